@@ -1,0 +1,71 @@
+Imports System.Threading
+
+Public Class frmDownloader
+    Dim threader As Thread
+    Dim _gurl As String
+    Dim grab As New grabit
+    Dim _gDIR As String
+    Dim supermin As Integer = 0
+    Private Sub cmdGO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGO.Click
+        launcher()
+    End Sub
+
+    ''' <summary>
+    ''' Each tick reads the progress of grab. supermin keeps the last count seen, so the bar steps
+    ''' only when grab.min has changed.
+    ''' </summary>
+    Private Sub tmMagic_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmMagic.Tick
+        If grab.done = False Then
+            ' While min is zero no file has finished yet, so Maximum is set again here to pick up
+            ' max once the page scan has set it.
+            If grab.min = 0 Then
+                prgStatus.Maximum = grab.max
+                lblStatus.Text = "Searching for images please wait..."
+            Else
+                lblStatus.Text = grab.min & " of " & grab.max & " downloaded."
+                If supermin <> grab.min Then
+                    supermin = grab.min
+                    prgStatus.PerformStep()
+                End If
+
+            End If
+        Else
+            ' Reset so the progress of the next run starts counting from zero.
+            supermin = 0
+            lblStatus.Text = "Done!"
+            tmMagic.Stop()
+            cmdGO.Enabled = True
+            threader.Abort()
+
+            If (CheckBox1.Checked) Then
+                ' txtChecker is in seconds and Interval is in milliseconds, so 60 becomes 60000.
+                ' CInt throws on text that is not a number.
+                tmChecker.Interval = CInt(txtChecker.Text) * 1000
+                tmChecker.Start()
+            End If
+        End If
+
+
+    End Sub
+    Public Function App_Path() As String
+        Return AppDomain.CurrentDomain.BaseDirectory
+    End Function
+    ''' <summary>
+    ''' Downloads go to the program's own folder until the user picks another.
+    ''' </summary>
+    Private Sub frmDownloader_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        lblDIR.Text = App_Path()
+        _gDIR = App_Path()
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
+            lblDIR.Text = FolderBrowserDialog1.SelectedPath
+            _gDIR = FolderBrowserDialog1.SelectedPath
+        End If
+    End Sub
+
+    Private Sub tmChecker_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmChecker.Tick
+        launcher()
+    End Sub
+End Class
