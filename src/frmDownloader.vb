@@ -37,7 +37,8 @@ Public Class frmDownloader
             cmdGO.Enabled = True
             threader.Abort()
 
-            If (CheckBox1.Checked) Then
+            ' A thread that is gone is not checked again.
+            If (CheckBox1.Checked) And Not grab.has404 Then
                 ' txtChecker is in seconds and Interval is in milliseconds, so 60 becomes 60000.
                 ' CInt throws on text that is not a number.
                 tmChecker.Interval = CInt(txtChecker.Text) * 1000
@@ -63,6 +64,23 @@ Public Class frmDownloader
             lblDIR.Text = FolderBrowserDialog1.SelectedPath
             _gDIR = FolderBrowserDialog1.SelectedPath
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Starts one run of grab for the URL in txtStart and the chosen folder. The recheck timer
+    ''' waits while the run goes; the tick starts it again when the run is done.
+    ''' </summary>
+    Private Sub launcher()
+        tmChecker.Stop()
+        grab.getURL = txtStart.Text
+        grab.saveDIR = _gDIR
+        grab.min = 0
+        grab.done = False
+        prgStatus.Value = 0
+        cmdGO.Enabled = False
+        threader = New Thread(AddressOf grab.getPictures)
+        threader.Start()
+        tmMagic.Start()
     End Sub
 
     Private Sub tmChecker_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmChecker.Tick
