@@ -2,12 +2,6 @@
 ' folder it is given by the request's path, whatever host the request names, and answers 404 for
 ' any other path. It listens on 127.0.0.1; the program reaches it through the http_proxy setting,
 ' so links to the image host reach it too.
-Imports System.IO
-Imports System.Net
-Imports System.Net.Sockets
-Imports System.Text
-Imports System.Threading
-
 Public Class BoardServer
     Private ReadOnly _root As String
     Private ReadOnly _listener As TcpListener
