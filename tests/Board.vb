@@ -61,6 +61,18 @@ Module Board
         window.Button1.PerformClick()
     End Sub
 
+    ''' <summary>A downloader window shown, with the folder chosen and, when given, the recheck ticked.</summary>
+    Function Downloader(ByVal folder As String, Optional ByVal recheckSeconds As String = Nothing) As frmDownloader
+        Dim window As New frmDownloader
+        window.Show()
+        ChooseFolder(window, folder)
+        If recheckSeconds IsNot Nothing Then
+            window.CheckBox1.Checked = True
+            window.txtChecker.Text = recheckSeconds
+        End If
+        Return window
+    End Function
+
     ''' <summary>Waits for a message box, reads its text and clicks OK. The box is Mono's own form.</summary>
     Function AnswerMessageBox() As String
         Dim box As Form = Nothing

@@ -19,9 +19,7 @@ Public Class JobTests
     <Fact>
     Sub TheChosenDownloadFolderShows()
         Dim folder As String = NewFolder()
-        Using window As New frmDownloader
-            window.Show()
-            ChooseFolder(window, folder)
+        Using window As frmDownloader = Downloader(folder)
             Assert.Equal(folder, window.lblDIR.Text)
         End Using
     End Sub
@@ -29,9 +27,7 @@ Public Class JobTests
     <Fact>
     Sub GoSavesEachLinkedImageOnceIntoTheFolder()
         Dim folder As String = NewFolder()
-        Using window As New frmDownloader
-            window.Show()
-            ChooseFolder(window, folder)
+        Using window As frmDownloader = Downloader(folder)
             window.txtStart.Text = Thread("go", "a.png", "b.png", "a.png")
             window.cmdGO.PerformClick()
             Assert.False(window.cmdGO.Enabled)
@@ -44,11 +40,7 @@ Public Class JobTests
     <Fact>
     Sub TheRecheckFetchesAnImageAddedLaterAndNotOneOnDisk()
         Dim folder As String = NewFolder()
-        Using window As New frmDownloader
-            window.Show()
-            ChooseFolder(window, folder)
-            window.CheckBox1.Checked = True
-            window.txtChecker.Text = "1"
+        Using window As frmDownloader = Downloader(folder, "1")
             window.txtStart.Text = Thread("recheck", "a.png")
             window.cmdGO.PerformClick()
             Assert.True(PumpUntil(Function() window.lblStatus.Text = "Done!"))
@@ -62,11 +54,7 @@ Public Class JobTests
     <Fact>
     Sub AThreadThatIsGoneIsToldAndNotChecked()
         Dim folder As String = NewFolder()
-        Using window As New frmDownloader
-            window.Show()
-            ChooseFolder(window, folder)
-            window.CheckBox1.Checked = True
-            window.txtChecker.Text = "1"
+        Using window As frmDownloader = Downloader(folder, "1")
             window.txtStart.Text = "http://boards.example/b/res/gone.html"
             window.cmdGO.PerformClick()
             Assert.Equal("This thread is gone.", AnswerMessageBox())
