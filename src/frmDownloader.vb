@@ -37,10 +37,9 @@ Public Class frmDownloader
             cmdGO.Enabled = True
             threader.Abort()
 
-            ' A thread that is gone is not checked again.
-            If (CheckBox1.Checked) And Not grab.has404 Then
+            ' A thread that is gone is not checked again; nor is any while txtChecker holds no number of seconds above zero.
+            If (CheckBox1.Checked) And Not grab.has404 AndAlso IsNumeric(txtChecker.Text) AndAlso CInt(txtChecker.Text) > 0 Then
                 ' txtChecker is in seconds and Interval is in milliseconds, so 60 becomes 60000.
-                ' CInt throws on text that is not a number.
                 tmChecker.Interval = CInt(txtChecker.Text) * 1000
                 tmChecker.Start()
             End If

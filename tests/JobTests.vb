@@ -49,6 +49,15 @@ Public Class JobTests
             Assert.True(PumpUntil(Function() File.Exists(Path.Combine(folder, "b.png")) AndAlso window.cmdGO.Enabled))
             Assert.Equal({"a.png=kept", "b.png=b.png"}, Saved(folder))
         End Using
+        ' With no number of seconds above zero to wait, the run ends and nothing is checked again.
+        For Each seconds As String In {"", "0"}
+            Using window As frmDownloader = Downloader(NewFolder(), seconds)
+                window.txtStart.Text = Thread("recheck", "a.png")
+                window.cmdGO.PerformClick()
+                Assert.True(PumpUntil(Function() window.lblStatus.Text = "Done!" AndAlso window.cmdGO.Enabled))
+                Assert.False(window.tmChecker.Enabled)
+            End Using
+        Next
     End Sub
 
     <Fact>
