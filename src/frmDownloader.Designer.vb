@@ -73,7 +73,6 @@ Partial Class frmDownloader
         Me.prgStatus.Location = New System.Drawing.Point(12, 170)
         Me.prgStatus.Name = "prgStatus"
         Me.prgStatus.Size = New System.Drawing.Size(397, 23)
-        Me.prgStatus.Step = 1
         Me.prgStatus.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.prgStatus.TabIndex = 3
         '

@@ -11,8 +11,8 @@ Public Class frmDownloader
     End Sub
 
     ''' <summary>
-    ''' Each tick reads the progress of grab. supermin keeps the last count seen, so the bar steps
-    ''' only when grab.min has changed.
+    ''' Each tick reads the progress of grab. supermin keeps the last count seen, so the bar moves
+    ''' by as many files as grab.min has changed.
     ''' </summary>
     Private Sub tmMagic_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmMagic.Tick
         If grab.done = False Then
@@ -24,8 +24,8 @@ Public Class frmDownloader
             Else
                 lblStatus.Text = grab.min & " of " & grab.max & " downloaded."
                 If supermin <> grab.min Then
+                    prgStatus.Increment(grab.min - supermin)
                     supermin = grab.min
-                    prgStatus.PerformStep()
                 End If
 
             End If
