@@ -115,6 +115,7 @@ Public Class grabit
         Finally
             Images.Clear()
             Images = Nothing
+            wc.Dispose()
         End Try
         _done = True
 
