@@ -71,7 +71,7 @@ Public Class frmDownloader
     ''' </summary>
     Private Sub launcher()
         tmChecker.Stop()
-        grab.getURL = txtStart.Text
+        grab.url = txtStart.Text
         grab.saveDIR = _gDIR
         grab.min = 0
         grab.done = False

@@ -15,7 +15,7 @@ Public Class grabit
             _saveDIR = value
         End Set
     End Property
-    WriteOnly Property getURL As String
+    WriteOnly Property url As String
         Set(ByVal value As String)
             _url = value
         End Set

@@ -6,7 +6,7 @@ Public Class GrabitTests
         File.Delete(Path.Combine(Site, "b/src/missing.png"))
         File.WriteAllText(Path.Combine(folder, "b.png"), "kept")
         Dim grab As New grabit
-        grab.getURL = url
+        grab.url = url
         grab.saveDIR = folder
         grab.getPictures()
         Assert.Equal(4, grab.max)
