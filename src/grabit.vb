@@ -58,17 +58,14 @@ Public Class grabit
     ''' each one into _saveDIR. done becomes True at the end, even after an error.
     ''' </summary>
     Sub getPictures()
-        Dim tempurl As String
-        tempurl = Me._url
         _done = False
         Dim Images As New ArrayList
         Dim wc As New WebClient
         Try
             'here we are going to create an Array
             Dim source As String
-            source = wc.DownloadString(tempurl)
+            source = wc.DownloadString(_url)
             Dim first As Integer = 0
-            Dim last As Integer = 0
             Dim s As String = ""
             first = InStr(source, "http://images.4chan.org/")
             ' This cuts off everything before the match. When first is 0 the whole string is kept,
@@ -94,8 +91,8 @@ Public Class grabit
                     ' "123.jpg".
                     filename = CStr(Images.Item(i)).Substring(CStr(Images.Item(i)).LastIndexOf("/") + 1)
                     ' Files already on disk are skipped, so a recheck fetches only new images.
-                    If File.Exists(Replace(_saveDIR & "/" & filename, "//", "/", 1, -1, CompareMethod.Binary)) = False Then
-                        wc.DownloadFile(CStr(Images.Item(i)), Replace(_saveDIR & "/" & filename, "//", "/", 1, -1, CompareMethod.Binary))
+                    If File.Exists(Replace(_saveDIR & "/" & filename, "//", "/")) = False Then
+                        wc.DownloadFile(CStr(Images.Item(i)), Replace(_saveDIR & "/" & filename, "//", "/"))
                     End If
                     ' Skipped files still advance min. A failed download leaves min unchanged.
                     _min = i + 1
