@@ -28,7 +28,7 @@ Partial Class frmDownloader
         Me.txtStart = New System.Windows.Forms.TextBox
         Me.Label1 = New System.Windows.Forms.Label
         Me.prgStatus = New System.Windows.Forms.ProgressBar
-        Me.tmMagic = New System.Windows.Forms.Timer(Me.components)
+        Me.tmProgress = New System.Windows.Forms.Timer(Me.components)
         Me.lblStatus = New System.Windows.Forms.Label
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog
         Me.CheckBox1 = New System.Windows.Forms.CheckBox
@@ -76,7 +76,7 @@ Partial Class frmDownloader
         Me.prgStatus.Style = System.Windows.Forms.ProgressBarStyle.Continuous
         Me.prgStatus.TabIndex = 3
         '
-        'tmMagic
+        'tmProgress
         '
         '
         'lblStatus
@@ -191,7 +191,7 @@ Partial Class frmDownloader
     Friend WithEvents txtStart As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents prgStatus As System.Windows.Forms.ProgressBar
-    Friend WithEvents tmMagic As System.Windows.Forms.Timer
+    Friend WithEvents tmProgress As System.Windows.Forms.Timer
     Friend WithEvents lblStatus As System.Windows.Forms.Label
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox

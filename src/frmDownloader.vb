@@ -5,16 +5,16 @@ Public Class frmDownloader
     Dim _gurl As String
     Dim grab As New grabit
     Dim _gDIR As String
-    Dim supermin As Integer = 0
+    Dim lastMin As Integer = 0
     Private Sub cmdGO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGO.Click
         launcher()
     End Sub
 
     ''' <summary>
-    ''' Each tick reads the progress of grab. supermin keeps the last count seen, so the bar moves
+    ''' Each tick reads the progress of grab. lastMin keeps the last count seen, so the bar moves
     ''' by as many files as grab.min has changed.
     ''' </summary>
-    Private Sub tmMagic_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmMagic.Tick
+    Private Sub tmProgress_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmProgress.Tick
         If grab.done = False Then
             ' While min is zero no file has finished yet, so Maximum is set again here to pick up
             ' max once the page scan has set it.
@@ -23,17 +23,17 @@ Public Class frmDownloader
                 lblStatus.Text = "Searching for images please wait..."
             Else
                 lblStatus.Text = grab.min & " of " & grab.max & " downloaded."
-                If supermin <> grab.min Then
-                    prgStatus.Increment(grab.min - supermin)
-                    supermin = grab.min
+                If lastMin <> grab.min Then
+                    prgStatus.Increment(grab.min - lastMin)
+                    lastMin = grab.min
                 End If
 
             End If
         Else
             ' Reset so the progress of the next run starts counting from zero.
-            supermin = 0
+            lastMin = 0
             lblStatus.Text = "Done!"
-            tmMagic.Stop()
+            tmProgress.Stop()
             cmdGO.Enabled = True
             threader.Abort()
 
@@ -79,7 +79,7 @@ Public Class frmDownloader
         cmdGO.Enabled = False
         threader = New Thread(AddressOf grab.getPictures)
         threader.Start()
-        tmMagic.Start()
+        tmProgress.Start()
     End Sub
 
     Private Sub tmChecker_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmChecker.Tick
