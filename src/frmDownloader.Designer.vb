@@ -31,10 +31,10 @@ Partial Class frmDownloader
         Me.tmProgress = New System.Windows.Forms.Timer(Me.components)
         Me.lblStatus = New System.Windows.Forms.Label
         Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog
-        Me.CheckBox1 = New System.Windows.Forms.CheckBox
+        Me.chkChecker = New System.Windows.Forms.CheckBox
         Me.txtChecker = New System.Windows.Forms.TextBox
         Me.Label2 = New System.Windows.Forms.Label
-        Me.Button1 = New System.Windows.Forms.Button
+        Me.cmdDIR = New System.Windows.Forms.Button
         Me.lblDIR = New System.Windows.Forms.Label
         Me.tmChecker = New System.Windows.Forms.Timer(Me.components)
         Me.PictureBox2 = New System.Windows.Forms.PictureBox
@@ -92,15 +92,15 @@ Partial Class frmDownloader
         '
         Me.FolderBrowserDialog1.RootFolder = System.Environment.SpecialFolder.MyComputer
         '
-        'CheckBox1
+        'chkChecker
         '
-        Me.CheckBox1.AutoSize = True
-        Me.CheckBox1.Location = New System.Drawing.Point(15, 56)
-        Me.CheckBox1.Name = "CheckBox1"
-        Me.CheckBox1.Size = New System.Drawing.Size(164, 17)
-        Me.CheckBox1.TabIndex = 5
-        Me.CheckBox1.Text = "Check for new Images every "
-        Me.CheckBox1.UseVisualStyleBackColor = True
+        Me.chkChecker.AutoSize = True
+        Me.chkChecker.Location = New System.Drawing.Point(15, 56)
+        Me.chkChecker.Name = "chkChecker"
+        Me.chkChecker.Size = New System.Drawing.Size(164, 17)
+        Me.chkChecker.TabIndex = 5
+        Me.chkChecker.Text = "Check for new Images every "
+        Me.chkChecker.UseVisualStyleBackColor = True
         '
         'txtChecker
         '
@@ -119,14 +119,14 @@ Partial Class frmDownloader
         Me.Label2.TabIndex = 7
         Me.Label2.Text = "seconds."
         '
-        'Button1
+        'cmdDIR
         '
-        Me.Button1.Location = New System.Drawing.Point(15, 94)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(164, 23)
-        Me.Button1.TabIndex = 8
-        Me.Button1.Text = "Change Download Directory"
-        Me.Button1.UseVisualStyleBackColor = True
+        Me.cmdDIR.Location = New System.Drawing.Point(15, 94)
+        Me.cmdDIR.Name = "cmdDIR"
+        Me.cmdDIR.Size = New System.Drawing.Size(164, 23)
+        Me.cmdDIR.TabIndex = 8
+        Me.cmdDIR.Text = "Change Download Directory"
+        Me.cmdDIR.UseVisualStyleBackColor = True
         '
         'lblDIR
         '
@@ -168,10 +168,10 @@ Partial Class frmDownloader
         Me.Controls.Add(Me.PictureBox2)
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.lblDIR)
-        Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.cmdDIR)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.txtChecker)
-        Me.Controls.Add(Me.CheckBox1)
+        Me.Controls.Add(Me.chkChecker)
         Me.Controls.Add(Me.lblStatus)
         Me.Controls.Add(Me.prgStatus)
         Me.Controls.Add(Me.Label1)
@@ -194,10 +194,10 @@ Partial Class frmDownloader
     Friend WithEvents tmProgress As System.Windows.Forms.Timer
     Friend WithEvents lblStatus As System.Windows.Forms.Label
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
-    Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkChecker As System.Windows.Forms.CheckBox
     Friend WithEvents txtChecker As System.Windows.Forms.TextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents cmdDIR As System.Windows.Forms.Button
     Friend WithEvents lblDIR As System.Windows.Forms.Label
     Friend WithEvents tmChecker As System.Windows.Forms.Timer
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox

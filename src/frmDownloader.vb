@@ -38,7 +38,7 @@ Public Class frmDownloader
             threader.Abort()
 
             ' A thread that is gone is not checked again; nor is any while txtChecker holds no number of seconds above zero.
-            If (CheckBox1.Checked) And Not grab.has404 AndAlso IsNumeric(txtChecker.Text) AndAlso CInt(txtChecker.Text) > 0 Then
+            If chkChecker.Checked AndAlso Not grab.has404 AndAlso IsNumeric(txtChecker.Text) AndAlso CInt(txtChecker.Text) > 0 Then
                 ' txtChecker is in seconds and Interval is in milliseconds, so 60 becomes 60000.
                 tmChecker.Interval = CInt(txtChecker.Text) * 1000
                 tmChecker.Start()
@@ -58,7 +58,7 @@ Public Class frmDownloader
         _gDIR = App_Path()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub cmdDIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDIR.Click
         If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
             lblDIR.Text = FolderBrowserDialog1.SelectedPath
             _gDIR = FolderBrowserDialog1.SelectedPath

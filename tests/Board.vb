@@ -58,7 +58,7 @@ Module Board
                                     End If
                                 End Sub
         accept.Start()
-        window.Button1.PerformClick()
+        window.cmdDIR.PerformClick()
     End Sub
 
     ''' <summary>A downloader window shown, with the folder chosen and, when given, the recheck ticked.</summary>
@@ -67,7 +67,7 @@ Module Board
         window.Show()
         ChooseFolder(window, folder)
         If recheckSeconds IsNot Nothing Then
-            window.CheckBox1.Checked = True
+            window.chkChecker.Checked = True
             window.txtChecker.Text = recheckSeconds
         End If
         Return window
