@@ -2,10 +2,9 @@ Public Class frmLoader
     ''' <summary>
     ''' Each click opens a new downloader window, each with its own grabit.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLoader.Click
-        Dim newThreader As New List(Of frmDownloader)
-        newThreader.Add(New frmDownloader)
-        newThreader(0).Show()
+    Private Sub cmdLoader_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdLoader.Click
+        Dim downloader As New frmDownloader
+        downloader.Show()
 
     End Sub
 End Class
