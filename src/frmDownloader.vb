@@ -37,7 +37,8 @@ Public Class frmDownloader
             cmdGO.Enabled = True
             threader.Abort()
 
-            ' A thread that is gone is not checked again; nor is any while txtChecker holds no number of seconds above zero.
+            ' A thread that is gone is not checked again; nor is any while txtChecker holds no number
+            ' of seconds above zero.
             If chkChecker.Checked AndAlso Not grab.has404 AndAlso IsNumeric(txtChecker.Text) AndAlso CInt(txtChecker.Text) > 0 Then
                 ' txtChecker is in seconds and Interval is in milliseconds, so 60 becomes 60000.
                 tmChecker.Interval = CInt(txtChecker.Text) * 1000
